@@ -230,4 +230,34 @@ namespace GVSINGLEPLAYERLib {
     /// </summary>
     [ComVisible(false)]
     public delegate void _DGVSinglePlayerEvents_LoginEventHandler([MarshalAs(UnmanagedType.BStr)] string lpAddress, int iPort, int iConnectID, int iStatus);
+
+    /// <summary>
+    /// One .NET event per method of `_DGVSinglePlayerEvents`, typed by the delegates above. Search,
+    /// Download and Login take the suffix Event, as in the Ax wrapper, since GVSinglePlayerClass has
+    /// methods of those names.
+    /// </summary>
+    [ComVisible(false)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    public interface _DGVSinglePlayerEvents_Event {
+        event _DGVSinglePlayerEvents_LoginOKEventHandler LoginOK;
+        event _DGVSinglePlayerEvents_LoginFailEventHandler LoginFail;
+        event _DGVSinglePlayerEvents_SearchEventHandler SearchEvent;
+        event _DGVSinglePlayerEvents_DisconnectEventHandler Disconnect;
+        event _DGVSinglePlayerEvents_BitmapEventHandler Bitmap;
+        event _DGVSinglePlayerEvents_VideoInfoEventHandler VideoInfo;
+        event _DGVSinglePlayerEvents_DownloadEventHandler DownloadEvent;
+        event _DGVSinglePlayerEvents_KeyInLoginOKEventHandler KeyInLoginOK;
+        event _DGVSinglePlayerEvents_KeyInLoginCancelEventHandler KeyInLoginCancel;
+        event _DGVSinglePlayerEvents_NowTimeEventHandler NowTime;
+        event _DGVSinglePlayerEvents_DownloadStartEventHandler DownloadStart;
+        event _DGVSinglePlayerEvents_DownloadSingleStartEventHandler DownloadSingleStart;
+        event _DGVSinglePlayerEvents_DownloadSingleEndEventHandler DownloadSingleEnd;
+        event _DGVSinglePlayerEvents_PictureEventHandler Picture;
+        event _DGVSinglePlayerEvents_SearchListEventHandler SearchList;
+        event _DGVSinglePlayerEvents_MergingEventHandler Merging;
+        event _DGVSinglePlayerEvents_MergedEventHandler Merged;
+        event _DGVSinglePlayerEvents_EventTimeEventHandler EventTime;
+        event _DGVSinglePlayerEvents_ResizingWndEventHandler ResizingWnd;
+        event _DGVSinglePlayerEvents_LoginEventHandler LoginEvent;
+    }
 }

@@ -27,6 +27,18 @@ namespace GVSINGLEPLAYERLib {
     public class GVSinglePlayerClass : _DGVSinglePlayer, GVSinglePlayer, _DGVSinglePlayerEvents_Event {
         
         /// <summary>
+        /// The recorder's address, user and password that Login takes, kept in the control.
+        /// </summary>
+        [System.Runtime.InteropServices.DispIdAttribute(1)]
+        public virtual extern string IPAddress { [return: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; [param: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(2)]
+        public virtual extern string UserID { [return: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; [param: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(3)]
+        public virtual extern string Password { [return: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; [param: System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] set; }
+        
+        /// <summary>
         /// With PreserveSig, the declared bool is taken as the control's own return value instead
         /// of being unwrapped from an HRESULT. InternalCall leaves the body to the runtime's COM
         /// dispatch. The DispId values in this class run from 38 to 106 and must match the
@@ -522,5 +534,49 @@ namespace GVSINGLEPLAYERLib {
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(106)]
         public virtual extern bool Merge2(int lGeneralCodec, [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string lpStartTime, [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string lpEndTime, [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] string lpFileName);
+        
+        /// <summary>
+        /// The events of _DGVSinglePlayerEvents_Event. Like the methods, they have no managed body:
+        /// the runtime hands each add and remove to the event provider that interface names.
+        /// </summary>
+        public virtual extern event _DGVSinglePlayerEvents_LoginOKEventHandler LoginOK;
+        
+        public virtual extern event _DGVSinglePlayerEvents_LoginFailEventHandler LoginFail;
+        
+        public virtual extern event _DGVSinglePlayerEvents_SearchEventHandler SearchEvent;
+        
+        public virtual extern event _DGVSinglePlayerEvents_DisconnectEventHandler Disconnect;
+        
+        public virtual extern event _DGVSinglePlayerEvents_BitmapEventHandler Bitmap;
+        
+        public virtual extern event _DGVSinglePlayerEvents_VideoInfoEventHandler VideoInfo;
+        
+        public virtual extern event _DGVSinglePlayerEvents_DownloadEventHandler DownloadEvent;
+        
+        public virtual extern event _DGVSinglePlayerEvents_KeyInLoginOKEventHandler KeyInLoginOK;
+        
+        public virtual extern event _DGVSinglePlayerEvents_KeyInLoginCancelEventHandler KeyInLoginCancel;
+        
+        public virtual extern event _DGVSinglePlayerEvents_NowTimeEventHandler NowTime;
+        
+        public virtual extern event _DGVSinglePlayerEvents_DownloadStartEventHandler DownloadStart;
+        
+        public virtual extern event _DGVSinglePlayerEvents_DownloadSingleStartEventHandler DownloadSingleStart;
+        
+        public virtual extern event _DGVSinglePlayerEvents_DownloadSingleEndEventHandler DownloadSingleEnd;
+        
+        public virtual extern event _DGVSinglePlayerEvents_PictureEventHandler Picture;
+        
+        public virtual extern event _DGVSinglePlayerEvents_SearchListEventHandler SearchList;
+        
+        public virtual extern event _DGVSinglePlayerEvents_MergingEventHandler Merging;
+        
+        public virtual extern event _DGVSinglePlayerEvents_MergedEventHandler Merged;
+        
+        public virtual extern event _DGVSinglePlayerEvents_EventTimeEventHandler EventTime;
+        
+        public virtual extern event _DGVSinglePlayerEvents_ResizingWndEventHandler ResizingWnd;
+        
+        public virtual extern event _DGVSinglePlayerEvents_LoginEventHandler LoginEvent;
     }
 }

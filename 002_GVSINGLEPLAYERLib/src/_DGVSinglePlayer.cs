@@ -24,6 +24,19 @@ namespace GVSINGLEPLAYERLib {
 	public interface _DGVSinglePlayer {
 		
 		/// <summary>
+		/// The recorder's address, user and password, which Login uses. The control's type library
+		/// is not to hand, so these DispIds, below the methods' 38, are this project's own.
+		/// </summary>
+		[DispId(1)]
+		string IPAddress { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+		
+		[DispId(2)]
+		string UserID { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+		
+		[DispId(3)]
+		string Password { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
+		
+		/// <summary>
 		/// Each DispId is the key Invoke uses. Changing one sends the call to a different member of
 		/// the control, even though the C# signature stays the same. PreserveSig with InternalCall
 		/// leaves the body to the runtime, which turns the VARIANT result into this bool.
@@ -389,5 +402,15 @@ namespace GVSINGLEPLAYERLib {
 		[DispId(106)]
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		bool Merge2(int lGeneralCodec, [MarshalAs(UnmanagedType.BStr)] string lpStartTime, [MarshalAs(UnmanagedType.BStr)] string lpEndTime, [MarshalAs(UnmanagedType.BStr)] string lpFileName);
+	}
+	
+	/// <summary>
+	/// The coclass interface: the control's members and its events under one name, with the same
+	/// Guid as _DGVSinglePlayer. CoClass makes `new GVSinglePlayer()` create GVSinglePlayerClass.
+	/// </summary>
+	[ComImport]
+	[Guid("6692D511-BA1C-4ADF-9607-CAEAA0A5576B")]
+	[CoClass(typeof(GVSinglePlayerClass))]
+	public interface GVSinglePlayer : _DGVSinglePlayer, _DGVSinglePlayerEvents_Event {
 	}
 }
