@@ -26,7 +26,7 @@ Public Class CGRForm
 
         CGRForm.INI.Lesen("Temp", "local", "", sb, sb.Capacity, "C:\ProgramData\BRARENIA\cgtool\rec.ini")
         irg = "CamGuard - " + sb.ToString() + " - Aufzeichnungen"
-        If irg <> "" Then
+        If sb.ToString() <> "" Then
             Label2.Text = "1"
             Me.Text = irg
         Else
