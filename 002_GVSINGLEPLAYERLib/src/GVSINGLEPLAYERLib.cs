@@ -234,8 +234,10 @@ namespace GVSINGLEPLAYERLib {
     /// <summary>
     /// One .NET event per method of `_DGVSinglePlayerEvents`, typed by the delegates above. Search,
     /// Download and Login take the suffix Event, as in the Ax wrapper, since GVSinglePlayerClass has
-    /// methods of those names.
+    /// methods of those names. ComEventInterface names the provider that advises a sink helper for
+    /// each handler added.
     /// </summary>
+    [ComEventInterface(typeof(_DGVSinglePlayerEvents), typeof(_DGVSinglePlayerEvents_EventProvider))]
     [ComVisible(false)]
     [TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface _DGVSinglePlayerEvents_Event {
