@@ -13,14 +13,14 @@ namespace GVSINGLEPLAYERLib {
     /// <summary>
     /// ComImport means the class has no managed implementation: constructing it creates the COM
     /// object registered under the Guid below, and every extern member is routed to that object.
-    /// TypeLibType 34 is the sum of the TypeLibTypeFlags values FCanCreate (2) and FControl (32),
-    /// so it marks a creatable control. The ComSourceInterfaces string is a list terminated by a
+    /// The TypeLibType flags FCanCreate and FControl mark a creatable control. The
+    /// ComSourceInterfaces string is a list terminated by a
     /// double null, naming one event interface whose events reach managed handlers through
     /// _DGVSinglePlayerEvents_Event. ClassInterfaceType.None means callers reach the members
     /// through the implemented interfaces, not an automatic class interface.
     /// </summary>
     [System.Runtime.InteropServices.ComImportAttribute()]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(34)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     [System.Runtime.InteropServices.GuidAttribute("B3DA8307-568E-40FA-9415-6144C370D86B")]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("GVSINGLEPLAYERLib._DGVSinglePlayerEvents\0\0")]
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]

@@ -18,9 +18,9 @@ namespace GVSINGLEPLAYERLib {
 	/// dispinterface or the cast throws InvalidCastException.
 	/// </summary>
 	[ComImport]
-	[TypeLibType(((short)(4112)))]
+	[TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
 	[Guid("6692D511-BA1C-4ADF-9607-CAEAA0A5576B")]
-	[InterfaceType(((short)(2)))]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	public interface _DGVSinglePlayer {
 		
 		/// <summary>
