@@ -41,7 +41,7 @@ namespace GVSINGLEPLAYERLib {
         /// <summary>
         /// With PreserveSig, the declared bool is taken as the control's own return value instead
         /// of being unwrapped from an HRESULT. InternalCall leaves the body to the runtime's COM
-        /// dispatch. The DispId values in this class run from 38 to 106 and must match the
+        /// dispatch. The methods' DispId values run from 38 to 106 and must match the
         /// control's type library; renumbering one would send calls to a different member. This
         /// overload takes no arguments.
         /// </summary>
